@@ -1,0 +1,4 @@
+Public Class スタンプ
+    Inherits System.Windows.Forms.Form
+
+End Class

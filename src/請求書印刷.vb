@@ -1,0 +1,4 @@
+Public Class 請求書印刷
+    Inherits System.Windows.Forms.Form
+
+End Class

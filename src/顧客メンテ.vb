@@ -1,0 +1,4 @@
+Public Class 顧客メンテ
+    Inherits System.Windows.Forms.Form
+
+End Class

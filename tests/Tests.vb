@@ -1,0 +1,96 @@
+Imports System.Drawing.Printing
+Imports System.IO
+Imports System.Text
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Each test runs in a fresh working directory holding a blank banar.jpg and the data below, starts the menu
+' there (the first start, inside the trial) and opens its screen from it; Module1's values are restored.
+Public Class Tests
+    Implements IDisposable
+
+    Private ReadOnly 画面 As WindowsApplication1.My.MyProject.MyForms = WindowsApplication1.My.MyProject.Forms
+    Private ReadOnly 初期値 As Dictionary(Of Reflection.FieldInfo, Object) = GetType(Module1).GetFields().ToDictionary(Function(f) f, Function(f) f.GetValue(Nothing))
+    Private ReadOnly 伝票() As String = {"1,2026/11/30,K1,A01,りんご,1,120", "2,2026/12/01,K1,A01,りんご,2,120", "2,2026/12/01,K1,B02,みかん,1,80",
+                                        "3,2026/12/05,K2,A01,りんご,1,120", "4,2026/12/10,K1,B02,みかん,3,80", "5,2026/12/11,K1,A01,りんご,1,120"}
+
+    Public Sub New()
+        Environment.CurrentDirectory = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Call New Drawing.Bitmap(1, 1).Save("banar.jpg", Drawing.Imaging.ImageFormat.Jpeg)
+        File.WriteAllLines("shohin.txt", {"A01,りんご,120", "B02,みかん,80"}, Encoding.Default)
+        File.WriteAllLines("kokyaku.txt", {"K1,山田", "K2,佐藤"}, Encoding.Default)
+        File.WriteAllLines("denpyo.txt", 伝票, Encoding.Default)
+        画面.menu.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
+        For Each field In 初期値
+            field.Key.SetValue(Nothing, field.Value)
+        Next
+        Application.DoEvents() ' takes the quit message that Application.Exit leaves for the next message loop
+    End Sub
+
+    ' Runs action and closes the forms it opens; returns how many of them were modal (the message boxes).
+    Private Function 閉じる(ByVal action As Action) As Integer
+        Dim open = Application.OpenForms.Cast(Of Form).ToList(), count = 0, timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form).Except(open).ToList()
+                                       If f.Modal Then count += 1
+                                       f.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Stop()
+        Return count
+    End Function
+
+    ' Clicks a button that prints doc; returns the pages printed.
+    Private Function 印刷(ByVal doc As PrintDocument, ByVal button As Button) As Integer
+        Dim controller As New PreviewPrintController
+        doc.PrintController = controller
+        閉じる(AddressOf button.PerformClick)
+        Return controller.GetPreviewPageInfo().Length
+    End Function
+
+    Private Function 行(ByVal filename As String) As String()
+        Return File.ReadAllLines(filename, Encoding.Default)
+    End Function
+
+    <Fact>
+    Public Sub 初回起動で試用開始を記録する()
+        Assert.Equal({Date.Today & ",0"}, 行("steel.txt"))
+        Assert.True(画面.menu.key.Visible)
+        Assert.NotNull(画面.menu.PictureBox1.Image)
+    End Sub
+
+    <Fact>
+    Public Sub 試用期限を過ぎると警告し終了する()
+        For Each days In {16, 21}
+            画面.menu.Close()
+            File.WriteAllText("steel.txt", Date.Today.AddDays(-days) & ",0", Encoding.Default)
+            Dim m = 画面.menu
+            Assert.Equal(If(days = 16, 1, 2), 閉じる(AddressOf m.Show))
+            Assert.Equal(days = 16, m.Visible)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub 違うキーは消すだけ()
+        画面.menu.key.Text = "123"
+        画面.menu.ok.PerformClick()
+        Assert.Equal("", 画面.menu.key.Text)
+        Assert.Equal({Date.Today & ",0"}, 行("steel.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub 終了でメニューを閉じる()
+        Dim m = 画面.menu
+        m.Button8.PerformClick()
+        Assert.False(m.Visible)
+    End Sub
+
+End Class
