@@ -93,4 +93,28 @@ Public Class Tests
         Assert.False(m.Visible)
     End Sub
 
+    <Fact>
+    Public Sub 商品メンテで登録する()
+        画面.menu.Button2.PerformClick()
+        画面.商品メンテ.DataGridView1.Rows.Add("C03", "ぶどう", "300")
+        画面.商品メンテ.Button1.PerformClick()
+        画面.商品メンテ.Close()
+        画面.menu.Button2.PerformClick()
+        Assert.Equal("ぶどう", 画面.商品メンテ.DataGridView1(1, 2).Value)
+        Assert.Equal({"A01,りんご,120", "B02,みかん,80", "C03,ぶどう,300"}, 行("shohin.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub 顧客メンテで登録しコードのない行は省く()
+        画面.menu.Button3.PerformClick()
+        画面.顧客メンテ.DataGridView1.Rows.RemoveAt(0)
+        画面.顧客メンテ.DataGridView1.Rows.Add("", "名無し")
+        画面.顧客メンテ.DataGridView1.Rows.Add("K3", "鈴木")
+        画面.顧客メンテ.Button1.PerformClick()
+        画面.顧客メンテ.Close()
+        画面.menu.Button3.PerformClick()
+        Assert.Equal("鈴木", 画面.顧客メンテ.DataGridView1(1, 1).Value)
+        Assert.Equal({"K2,佐藤", "K3,鈴木"}, 行("kokyaku.txt"))
+    End Sub
+
 End Class
