@@ -5,8 +5,8 @@
 Module Module1
 
     Public x座標, y座標 As Double
-    Public font_name As String
-    Public font_size As Integer
+    Public font_name As String = "ＭＳ ゴシック"
+    Public font_size As Integer = 10
     Public all_x As Double = 0.0, all_y As Double = 0.0, all_xt As Double = 1.0, all_yt As Double = 4.0
     Public x0 As Double = 30.0, x1 As Double = 48.0, x2 As Double = 21.0
     Public x3 As Double = 20.5, x3_pit As Double = 4.0, x4 As Double = 42.0

@@ -117,4 +117,41 @@ Public Class Tests
         Assert.Equal({"K2,佐藤", "K3,鈴木"}, 行("kokyaku.txt"))
     End Sub
 
+    <Fact>
+    Public Sub 伝票を入力し印刷して登録する()
+        画面.menu.Button1.PerformClick()
+        Dim s = 画面.伝票画面
+        Assert.Equal("6", s.Label1.Text)
+        s.ComboBox1.SelectedValue = "K2"
+        s.DateTimePicker1.Value = #12/15/2026#
+        For i = 0 To 1
+            s.DataGridView1(0, i).Value = {"A01", "B02"}(i)
+            s.DataGridView1(2, i).Value = "2"
+        Next
+        Assert.Equal("400", s.Label2.Text)
+        Assert.Equal(1, 印刷(s.PrintDocument1, s.Button2))
+        s.Button1.PerformClick()
+        Assert.Equal(伝票.Concat({"6,2026/12/15,K2,A01,りんご,2,120", "6,2026/12/15,K2,B02,みかん,2,80"}), 行("denpyo.txt"))
+        Assert.Equal("7", s.Label1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub 顧客がなければ伝票を登録しない()
+        File.Delete("kokyaku.txt")
+        画面.menu.Button1.PerformClick()
+        画面.伝票画面.DataGridView1(0, 0).Value = "A01"
+        Assert.Equal(1, 閉じる(AddressOf 画面.伝票画面.Button1.PerformClick))
+        Assert.Equal(伝票, 行("denpyo.txt"))
+    End Sub
+
+    <Fact>
+    Public Sub 伝票を削除する()
+        画面.menu.Button7.PerformClick()
+        For Each no In {"2", "9"}
+            画面.伝票削除.TextBox1.Text = no
+            Assert.Equal(1, 閉じる(AddressOf 画面.伝票削除.Button1.PerformClick))
+            Assert.Equal(伝票.Where(Function(l) Not l.StartsWith("2,")), 行("denpyo.txt"))
+        Next
+    End Sub
+
 End Class
