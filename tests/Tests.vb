@@ -154,4 +154,18 @@ Public Class Tests
         Next
     End Sub
 
+    <Fact>
+    Public Sub 期間内の伝票で請求書を印刷する()
+        画面.menu.Button4.PerformClick()
+        Dim s = 画面.請求書印刷
+        s.ComboBox1.SelectedValue = "K1"
+        s.DateTimePicker1.Value = #12/1/2026#
+        s.DateTimePicker2.Value = #12/10/2026 11:00:00 PM#
+        Assert.Equal(1, 印刷(s.PrintDocument1, s.Button1))
+        Assert.Equal({"2026/12/01,2,320", "2026/12/10,4,240"}, s.明細.Rows.Cast(Of DataRow).Select(Function(r) String.Join(",", r.ItemArray)))
+        s.DateTimePicker1.Value = #12/2/2026#
+        s.DateTimePicker2.Value = #12/9/2026#
+        Assert.Equal(0, 印刷(s.PrintDocument1, s.Button1))
+    End Sub
+
 End Class
