@@ -168,4 +168,40 @@ Public Class Tests
         Assert.Equal(0, 印刷(s.PrintDocument1, s.Button1))
     End Sub
 
+    <Fact>
+    Public Sub 印字合わせを反映する()
+        Dim controller As New PreviewPrintController
+        画面.伝票画面.PrintDocument1.PrintController = controller
+        画面.menu.Button5.PerformClick()
+        Dim p = 画面.伝票プレピュー
+        p.DataGridView1(1, 2).Value = "5"
+        p.CheckedListBox1.SetItemChecked(1, False)
+        p.Button1.PerformClick()
+        Assert.Equal(5.0, all_x)
+        Assert.False(印刷オプション_日付flg)
+        p.Button2.PerformClick()
+        Assert.Single(controller.GetPreviewPageInfo())
+        p.DataGridView1(1, 2).Value = "7"
+        p.DataGridView1(1, 11).Value = "abc"
+        Assert.Equal(1, 閉じる(AddressOf p.Button1.PerformClick))
+        Assert.Equal(5.0, all_x)
+    End Sub
+
+    <Fact>
+    Public Sub スタンプを作成する()
+        画面.menu.Button6.PerformClick()
+        Dim s = 画面.スタンプ
+        s.DataGridView1(0, 0).Value = "山田商店"
+        s.DataGridView1(1, 0).Value = "10"
+        s.DataGridView1(2, 2).Value = "20.5"
+        s.Button1.PerformClick()
+        Assert.Equal("山田商店", tenmei)
+        Assert.Equal(10.0, tenmei_x)
+        Assert.Equal(20.5, tel1_y)
+        s.DataGridView1(0, 0).Value = "別"
+        s.DataGridView1(1, 4).Value = "x"
+        Assert.Equal(1, 閉じる(AddressOf s.Button1.PerformClick))
+        Assert.Equal("山田商店", tenmei)
+    End Sub
+
 End Class
