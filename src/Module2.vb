@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Reads and writes the data files in the working directory: one record a line, fields joined by commas,
-''' no header. Every screen goes through these two routines.
+''' no header. Every screen reads and writes them through 読込 and 保存.
 ''' </summary>
 Module Module2
 
